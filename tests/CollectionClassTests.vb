@@ -1,6 +1,3 @@
-Imports GenericInterfaces
-Imports Xunit
-
 Public Class CollectionClassTests
     <Fact>
     Public Sub KeyedCollectionAddsFindsRemovesAndEnumeratesInOrder()
