@@ -11,7 +11,7 @@ Public MustInherit Class CollectionClass(Of T As {Class, New})
     ''' sKey must not be Nothing because Trim is called on it. A blank key stores the item without a
     ''' key. A duplicate key makes Collection.Add throw.
     ''' </summary>
-    Public Function Add(Optional ByVal oAnyObject As T = Nothing, Optional ByVal sKey As String = "") As T Implements FRInterfaces.ICollectionCommon(Of T).Add
+    Public Function Add(Optional ByVal oAnyObject As Object = Nothing, Optional ByVal sKey As String = "") As T Implements FRInterfaces.ICollectionCommon(Of T).Add
         Dim oItem As T
 
         If oAnyObject Is Nothing Then

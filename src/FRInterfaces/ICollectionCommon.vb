@@ -3,10 +3,10 @@ Namespace FRInterfaces
 ''' Shared contract for the keyed collections. Add creates the item when none is passed and returns
 ''' it for the caller to fill.
 ''' </summary>
-Public Interface ICollectionCommon(Of T As Class)
+Public Interface ICollectionCommon(Of Out T As Class)
     Inherits System.Collections.IEnumerable
     Function Exists(ByVal oKey As Object) As Boolean
     Sub Remove(ByVal oKey As Object)
-    Function Add(Optional ByVal oObject As T = Nothing, Optional ByVal sKey As String = "") As T
+    Function Add(Optional ByVal oObject As Object = Nothing, Optional ByVal sKey As String = "") As T
 End Interface
 End Namespace
