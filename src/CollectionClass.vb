@@ -5,7 +5,7 @@
 Public MustInherit Class CollectionClass(Of T As {Class, New})
     Implements FRInterfaces.ICollectionCommon(Of T)
 
-    Private clnCollectionOfOjects As Collection
+    Private clnCollectionOfObjects As Collection
 
     ''' <summary>
     ''' sKey must not be Nothing because Trim is called on it. A blank key stores the item without a
@@ -21,9 +21,9 @@ Public MustInherit Class CollectionClass(Of T As {Class, New})
         End If
 
         If sKey.Trim.Length = 0 Then
-            clnCollectionOfOjects.Add(oItem)
+            clnCollectionOfObjects.Add(oItem)
         Else
-            clnCollectionOfOjects.Add(oItem, sKey)
+            clnCollectionOfObjects.Add(oItem, sKey)
         End If
         Return oItem
 
@@ -31,7 +31,7 @@ Public MustInherit Class CollectionClass(Of T As {Class, New})
 
     Public ReadOnly Property Count() As Long
         Get
-            Return clnCollectionOfOjects.Count
+            Return clnCollectionOfObjects.Count
         End Get
     End Property
 
@@ -41,7 +41,7 @@ Public MustInherit Class CollectionClass(Of T As {Class, New})
     ''' </summary>
     Public Function Exists(ByVal oKey As Object) As Boolean Implements FRInterfaces.ICollectionCommon(Of T).Exists
         Try
-            If clnCollectionOfOjects.Item(oKey) Is Nothing Then
+            If clnCollectionOfObjects.Item(oKey) Is Nothing Then
                 Return False
             Else
                 Return True
@@ -58,23 +58,23 @@ Public MustInherit Class CollectionClass(Of T As {Class, New})
     ''' </summary>
     Public ReadOnly Property Item(ByVal oKey As Object) As T
         Get
-            Return clnCollectionOfOjects.Item(oKey)
+            Return clnCollectionOfObjects.Item(oKey)
         End Get
     End Property
 
     Public Sub Remove(ByVal oKey As Object) Implements FRInterfaces.ICollectionCommon(Of T).Remove
-        clnCollectionOfOjects.Remove(oKey)
+        clnCollectionOfObjects.Remove(oKey)
     End Sub
 
     ''' <summary>
     ''' Items are enumerated in the order they were added.
     ''' </summary>
     Public Function GetEnumerator() As System.Collections.IEnumerator Implements FRInterfaces.ICollectionCommon(Of T).GetEnumerator
-        Return clnCollectionOfOjects.GetEnumerator
+        Return clnCollectionOfObjects.GetEnumerator
     End Function
 
 
     Public Sub New()
-        clnCollectionOfOjects = New Collection
+        clnCollectionOfObjects = New Collection
     End Sub
 End Class

@@ -2,18 +2,18 @@ Module StartUP
     Sub Main()
         Dim objFilesProcessed As FilesInformation
         objFilesProcessed = New FilesInformation
-        Dim objFileInfomation As FileInformation
+        Dim objFileInformation As FileInformation
 
         ' Add with no arguments creates the FileInformation and stores it without a key.
-        objFileInfomation = objFilesProcessed.Add()
-        objFileInfomation.GetFileInfo("SomeFile")
+        objFileInformation = objFilesProcessed.Add()
+        objFileInformation.GetFileInfo("SomeFile")
 
         Dim objFileLevelTags As Tags
         ' This is the same collection the sample transaction holds.
-        objFileLevelTags = objFileInfomation.GetFileLevelTags
+        objFileLevelTags = objFileInformation.GetFileLevelTags
 
 
-        objFileInfomation = Nothing
+        objFileInformation = Nothing
         objFilesProcessed = Nothing
 
     End Sub
