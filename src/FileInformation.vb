@@ -49,7 +49,7 @@ Public Class FileInformation
     Public Sub GetFileInfo(ByVal sFileName As String) Implements FRInterfaces.IFileInformation.GetFileInfo
         Dim TagObject As Tag
 
-        Dim objTags As CollectionClass(Of Tag)
+        Dim objTags As Tags
 
         strFileName = sFileName
         objTags = New Tags
